@@ -706,6 +706,26 @@ Partial Public Class DCBL_Gui
         AppendStringToLog()
     End Sub
 
+    Private Sub RunList_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RunList.Tick
+        If Not AutoRun.Checked Then
+            Exit Sub
+        End If
+        ' Each tick sends the next position of the list as an absolute move, back to the first
+        ' after the last.
+        Dim values() As String = Trim(txtARValues.Text).Split(","c)
+        ReDim ListPositions(values.Length - 1)
+        For index As Integer = 0 To values.Length - 1
+            Single.TryParse(values(index), ListPositions(index))
+        Next
+        If auto_index >= ListPositions.Length Then
+            auto_index = 0
+        End If
+        cmbAbsRel.SelectedIndex = 0
+        txtPosAngle.Text = ListPositions(auto_index).ToString()
+        BtnPosSpin_Click(BtnPosSpin, EventArgs.Empty)
+        auto_index = auto_index + 1
+    End Sub
+
     Private Sub txtARValues_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtARValues.TextChanged
         ' Editing the auto-run values unchecks AutoRun.
         AutoRun.Checked = False
