@@ -86,6 +86,12 @@ Public Class ConnectionTests
                 form.btnMASet.PerformClick()
                 Assert.Equal("Exeeds Maximum or Stroke value. Set to 0.2 mm", form.lblMAMessage.Text)
                 WaitFor(Function() unit.Settings(5) = 819, "minimum 0.2 mm")
+                form.txtZR.Text = "100"
+                form.btnZRSet.PerformClick()
+                WaitFor(Function() unit.Settings(6) = 409600, "maximum 100 mm")
+                form.cmbUnits.SelectedIndex = 1
+                form.btnUnitsSet.PerformClick()
+                WaitFor(Function() unit.Settings(8) = 1, "units in")
             End Sub)
     End Sub
 

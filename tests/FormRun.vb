@@ -48,6 +48,14 @@ Friend Module FormRun
         End While
     End Sub
 
+    ' Calls one of the form's private members, as its events do.
+    Friend Function Member(ByVal form As DCBL_Gui, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim method As Reflection.MethodInfo = GetType(DCBL_Gui).GetMethod(name, flags)
+        If method IsNot Nothing Then Return method.Invoke(form, args)
+        Return GetType(DCBL_Gui).GetField(name, flags).GetValue(form)
+    End Function
+
     ' Picks the first listed port, as a user would, and waits for the first configuration read.
     Friend Function Connect(ByVal form As DCBL_Gui) As Actuator
         form.COMPortsBox.SelectedIndex = 0

@@ -60,7 +60,7 @@ Public Class WindowTests
         FormRun.WithForm(
             Sub(form)
                 FormRun.Connect(form)
-                port = form.GetType().GetField("_COMPort", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+                port = Member(form, "_COMPort")
                 Assert.True(CBool(port.IsOpen))
                 form.Close()
                 Assert.False(form.UpdateGUI.Enabled)
@@ -76,10 +76,11 @@ Public Class WindowTests
                 Dim unit As Actuator = FormRun.Connect(form)
                 unit.Settings(1) = 0
                 Pump(300)
-                Dim port As Object = form.GetType().GetField("_COMPort", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+                Dim port As Object = Member(form, "_COMPort")
                 Dim frame() As Byte = {135, 0, 10, 1, 0, 1, 2, 3, 4, 0, 10, 2, 0, 0, 0, 0, 255}
-                port.GetType().GetMethod("Deliver", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(port, {New Byte() {135, 1, 0, 0}})
-                port.GetType().GetMethod("Deliver", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(port, {frame})
+                Dim deliver As Reflection.MethodInfo = port.GetType().GetMethod("Deliver", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                deliver.Invoke(port, {New Byte() {135, 1, 0, 0}})
+                deliver.Invoke(port, {frame})
                 WaitFor(Function() form.lblNumPos.Text = "(-8,438,017)", "the negative position")
                 Assert.Equal("Speed: -3.369 mm/s", form.lblSRPM.Text)
                 Assert.Equal("2 A", form.lblCurrent.Text)
