@@ -125,8 +125,7 @@ Public Class Actuator
         Else
             Select Case command(0)
                 Case 128
-                    Dim pace As Integer = Math.Min(CInt(command(1)), 127) * Actuator.Pace
-                    Speed = If(command(2) = 1, pace, -pace)
+                    Speed = If(command(2) = 1, 1, -1) * command(1) * Pace
                     spinning = Speed <> 0
                     moving = False
                     reached = False
