@@ -38,6 +38,7 @@ Partial Class frmMessage
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(284, 47)
         Me.ControlBox = False
+        Me.Controls.Add(Me.progEeprom)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "frmMessage"
         Me.ShowInTaskbar = False
