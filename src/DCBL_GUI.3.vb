@@ -13,6 +13,7 @@ Partial Public Class DCBL_Gui
                 RXByte = COMPort.ReadByte()
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Exit Do
             End Try
 
             ' A 0x87 (status) or 0x90 (config) byte restarts the frame at index 0, so any partial
@@ -53,6 +54,7 @@ Partial Public Class DCBL_Gui
             Dim mystart As ThreadStart = AddressOf ParseMessage
             Dim myThread As New Thread(mystart)
             myThread.Start()
+            myThread.Join()
 
         End If
 

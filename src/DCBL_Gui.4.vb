@@ -176,17 +176,17 @@ Partial Public Class DCBL_Gui
             If units = "mm" Then
                 ' The slider works in hundredths of a millimetre whatever units are shown, so
                 ' inches are multiplied by 25.4 first.
-                PosCommand.Value = CInt(posAngle * 100)
+                PosCommand.Value = CInt(Math.Min(Math.Max(posAngle * 100, PosCommand.Minimum), PosCommand.Maximum))
             Else
-                PosCommand.Value = CInt(25.4 * posAngle * 100)
+                PosCommand.Value = CInt(Math.Min(Math.Max(25.4 * posAngle * 100, PosCommand.Minimum), PosCommand.Maximum))
             End If
 
         Else
             CommAngle(1) = 0
             ' In relative mode the slider shows the resulting absolute position. The millimetre
             ' value is rounded to a whole number before scaling by 100, so the slider lands on
-            ' whole millimetres.
-            PosCommand.Value = 100 * CInt((Angle + PosComm) * Pitch / (16384))
+            ' whole millimetres. Either way a target beyond the slider leaves it at its end.
+            PosCommand.Value = Math.Min(Math.Max(100 * CInt((Angle + PosComm) * Pitch / (16384)), PosCommand.Minimum), PosCommand.Maximum)
         End If
 
         '2 = sign: 1-plus, 0-minus
@@ -755,11 +755,13 @@ Partial Public Class DCBL_Gui
             Dim boldFont As Font = New Font(tabsSet.Font.Name, tabsSet.Font.Size, FontStyle.Bold)
             e.Graphics.FillRectangle(backBrush, tabBounds)
             e.Graphics.DrawString(currentTab.Text, boldFont, textBrush, tabBounds, textFormat)
+            boldFont.Dispose()
         Else
             e.Graphics.DrawString(currentTab.Text, e.Font, textBrush, tabBounds, textFormat)
         End If
         textBrush.Dispose()
         backBrush.Dispose()
+        textFormat.Dispose()
     End Sub
 
     Private Sub btnSetMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetMin.Click
@@ -889,11 +891,11 @@ Partial Public Class DCBL_Gui
         Dim counterValue As Integer
         If units = "mm" Then
             ' At a 1 mm pitch, 10 mm gives 163840 counts and 1 inch gives 25.4*16384 = 416153.6,
-            ' rounded to 416154. Convert.ToInt32 rounds halves to even and throws
-            ' OverflowException beyond the Integer range.
-            counterValue = Convert.ToInt32(unitsValue * countsPerUnit)
+            ' rounded to 416154. Convert.ToInt32 rounds halves to even. Values beyond the Integer
+            ' range are held at plus or minus Integer.MaxValue, so Math.Abs of the result is safe.
+            counterValue = Convert.ToInt32(Math.Min(Math.Max(CDbl(unitsValue * countsPerUnit), -Integer.MaxValue), Integer.MaxValue))
         Else
-            counterValue = Convert.ToInt32(25.4 * unitsValue * countsPerUnit)
+            counterValue = Convert.ToInt32(Math.Min(Math.Max(25.4 * unitsValue * countsPerUnit, -Integer.MaxValue), Integer.MaxValue))
         End If
         Return counterValue
     End Function

@@ -16,6 +16,11 @@ Public Class OperationTests
                 form.txtPosAngle.Text = "-10"
                 form.BtnPosSpin.PerformClick()
                 WaitFor(Function() unit.Position = 40 * CountsPerMm, "40 mm")
+                WaitFor(Function() form.lblNumPos.Text = "(163,840)", "the 40 mm feedback")
+                form.txtPosAngle.Text = "-60"
+                form.BtnPosSpin.PerformClick()
+                Assert.Equal(0, form.PosCommand.Value)
+                WaitFor(Function() unit.Position = 0, "the move below zero, stopped at the minimum")
                 form.cmbAbsRel.SelectedIndex = 0
                 form.txtPosAngle.Text = "150"
                 form.txtPosDuty.Text = "200"
@@ -25,6 +30,10 @@ Public Class OperationTests
                 form.btnPosStop.PerformClick()
                 WaitFor(Function() unit.Speed = 0, "the stop")
                 Assert.True(unit.Position < 150 * CountsPerMm)
+                form.txtPosAngle.Text = "9999999"
+                form.BtnPosSpin.PerformClick()
+                Assert.Equal(17000, form.PosCommand.Value)
+                WaitFor(Function() unit.Target = 692874, "the move beyond the slider, stopped at the maximum")
             End Sub)
     End Sub
 

@@ -38,6 +38,8 @@ Public Class WindowTests
                 Assert.Equal("(104,038)", form.lblAngleDec.Text)
                 form.txtMA.Text = "2"
                 Assert.Equal("(208,077)", form.lblCountL1.Text)
+                form.txtZR.Text = "9999999"
+                Assert.Equal("(2,147,483,647)", form.lblCountL2.Text)
             End Sub)
     End Sub
 
