@@ -246,6 +246,8 @@ Partial Public Class DCBL_Gui
     Private Sub DCBL_Gui_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         UpdateGUI.Stop()
         ProcessValues.Stop()
+        ' A log still running is flushed, so the rows buffered since its last flush are kept.
+        If isLogging Then AppendStringToLog()
 
         Application.DoEvents()
         Thread.Sleep(200)
@@ -393,8 +395,9 @@ Partial Public Class DCBL_Gui
             validCommand = False
         End If
 
-        ' index becomes the position of the first 255 after byte 0. It stays 0 when there is none.
-        For index2 As Integer = 1 To 10
+        ' index becomes the position of the first 255 after byte 1, so a check byte fits before
+        ' it. It stays 0 when there is none.
+        For index2 As Integer = 2 To 10
             If testByte(index2) = 255 Then
 
                 index = index2

@@ -702,8 +702,8 @@ Partial Public Class DCBL_Gui
 
     Private Sub btnStopLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStopLog.Click
         isLogging = False
-        ' This flushes whatever is buffered below the 400-line threshold.
-        AppendStringToLog()
+        ' This flushes whatever is buffered below the 400-line threshold, once a log was started.
+        If logFile <> "" Then AppendStringToLog()
     End Sub
 
     Private Sub RunList_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RunList.Tick

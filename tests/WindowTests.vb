@@ -8,17 +8,22 @@ Public Class WindowTests
         FormRun.WithForm(
             Sub(form)
                 FormRun.Connect(form)
+                form.btnStopLog.PerformClick()
                 form.txtLogFile.Text = "test-log.csv"
                 form.btnStartLogging.PerformClick()
                 form.btnPosStop.PerformClick()
                 Pump(500)
                 form.btnStopLog.PerformClick()
+                form.btnStartLogging.PerformClick()
+                form.btnClearErrors.PerformClick()
+                Pump(500)
             End Sub)
         Dim rows() As String = IO.File.ReadAllLines(logPath)
         IO.File.Delete(logPath)
         Assert.Equal("TimeStamp,RxTx,MsgType,SSign,SLB,SHB,PSign,P0,P1,P2,P3,P4,CLB,CHB,F,EL,EH,Chk,Term", rows(0))
         Assert.Contains(rows, Function(row) row.Contains(",Rx, 135,"))
         Assert.Contains(rows, Function(row) row.EndsWith(",Tx, 131,0,3,255,,,,,,,,,,,,,"))
+        Assert.Contains(rows, Function(row) row.EndsWith(",Tx, 132,0,4,255,,,,,,,,,,,,,"))
     End Sub
 
     <Fact>
