@@ -74,9 +74,9 @@ Partial Public Class DCBL_Gui
             ' Any status frame zeroes the config-reply counter, so GetAllConfig only counts
             ' replies received after the last status frame.
             countConfigMess = 0
-            motorRPM = RXArray(2) + 128 * RXArray(3)
-            'adjust RPM if CCW
-            If (RXArray(1) = 0) Then motorRPM = motorRPM * -1
+            motorSpeed = RXArray(2) + 128 * RXArray(3)
+            'adjust speed if CCW
+            If (RXArray(1) = 0) Then motorSpeed = motorSpeed * -1
 
             ' Five 7-bit groups give up to 35 bits. The Double constants make the sum Double, so
             ' it does not overflow Integer.
@@ -286,8 +286,8 @@ Partial Public Class DCBL_Gui
 
         ' The check byte is the XOR of every byte except the last two (the check slot and the 255
         ' terminator). For example, 130 Xor 1 = 131, And &H7F = 3.
-        For index2 As Byte = 0 To commandToSend.Length - 3
-            checkByte = checkByte Xor commandToSend(index2)
+        For index As Byte = 0 To commandToSend.Length - 3
+            checkByte = checkByte Xor commandToSend(index)
         Next
         ' The mask keeps the result below 128. Values of 128 and above are reserved for the
         ' leading byte and the terminator.
@@ -376,14 +376,14 @@ Partial Public Class DCBL_Gui
         Dim testByteStr As String
         Dim testByte(11) As Byte
         Dim validCommand As Boolean = True
-        Dim index As Byte = 0
+        Dim terminatorIndex As Byte = 0
         lblSendMessage.Text = "-"
         lblTestComm.Text = ""
 
-        For index2 As Integer = 0 To 10
-            testByteStr = grpTestComm.Controls("C" & index2).Text
-            If Byte.TryParse(testByteStr, testByte(index2)) = False Then
-                lblTestComm.Text = lblTestComm.Text & "B" & index2 & " Not a byte,"
+        For index As Integer = 0 To 10
+            testByteStr = grpTestComm.Controls("C" & index).Text
+            If Byte.TryParse(testByteStr, testByte(index)) = False Then
+                lblTestComm.Text = lblTestComm.Text & "B" & index & " Not a byte,"
                 validCommand = False
 
             End If
@@ -395,45 +395,46 @@ Partial Public Class DCBL_Gui
             validCommand = False
         End If
 
-        ' index becomes the position of the first 255 after byte 1, so a check byte fits before
-        ' it. It stays 0 when there is none.
-        For index2 As Integer = 2 To 10
-            If testByte(index2) = 255 Then
+        ' terminatorIndex becomes the position of the first 255 after byte 1, so a check byte fits
+        ' before it. It stays 0 when there is none.
+        For index As Integer = 2 To 10
+            If testByte(index) = 255 Then
 
-                index = index2
+                terminatorIndex = index
                 Exit For
             End If
 
         Next
 
-        If index = 0 Then
+        If terminatorIndex = 0 Then
             lblTestComm.Text = lblTestComm.Text & " Missing Termination,"
             validCommand = False
 
         End If
 
         ' Data bytes between the header and the terminator must be 127 or less.
-        For index2 As Integer = 1 To index - 1
-            If testByte(index2) > 127 Then
+        For index As Integer = 1 To terminatorIndex - 1
+            If testByte(index) > 127 Then
 
-                lblTestComm.Text = lblTestComm.Text & "B" & index2 & " >127,"
+                lblTestComm.Text = lblTestComm.Text & "B" & index & " >127,"
                 validCommand = False
             End If
         Next
 
         If validCommand Then
             lblTestComm.Text = lblTestComm.Text & " Command OK"
-            ' CommandByte holds the header through the terminator, which is index + 1 bytes.
-            ReDim CommandByte(index)
-            For index2 As Integer = 0 To index
-                CommandByte(index2) = testByte(index2)
+            ' CommandByte holds the header through the terminator, which is terminatorIndex + 1
+            ' bytes.
+            ReDim CommandByte(terminatorIndex)
+            For index As Integer = 0 To terminatorIndex
+                CommandByte(index) = testByte(index)
             Next
 
             ' put check byte
-            CommandByte(index - 1) = getCommandCheckByte(CommandByte)
+            CommandByte(terminatorIndex - 1) = getCommandCheckByte(CommandByte)
             ' The computed check byte replaces whatever was typed in the slot before the
             ' terminator, and it is shown back in that textbox.
-            grpTestComm.Controls("C" & index - 1).Text = CommandByte(index - 1)
+            grpTestComm.Controls("C" & terminatorIndex - 1).Text = CommandByte(terminatorIndex - 1)
 
         End If
         validateTestCommand = validCommand

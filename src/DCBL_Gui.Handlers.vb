@@ -421,9 +421,9 @@ Partial Public Class DCBL_Gui
             Pitch = 1
         End If
 
-        ' countsPerUnit is always counts per millimetre: 16384 counts per pitch, so a 2.5 mm pitch
-        ' gives 6553.6. Inch values are converted by 25.4 separately.
-        countsPerUnit = 16384 / Pitch
+        ' 16384 counts per pitch, so a 2.5 mm pitch gives 6553.6 counts per millimetre. Inch values
+        ' are converted by 25.4 separately.
+        countsPerMm = 16384 / Pitch
 
         'Add 1 to the Motor Talking variable (if it is coming to the maximum value), set it to 13
         MotorIsTalking += 1
@@ -461,7 +461,7 @@ Partial Public Class DCBL_Gui
 
         lblStatus.Text = strStatus              'Status Message
         lblLastCommand.Text = strCmdByte        'Display last command sento to the motor (just for debuggin)
-        lblSRPM.Text = "Speed: " & GetUnitsValue(CInt(motorRPM * 100)).ToString("N3") & " " & units & "/s"
+        lblSRPM.Text = "Speed: " & GetUnitsValue(CInt(motorSpeed * 100)).ToString("N3") & " " & units & "/s"
 
         ' A raw reading of 102 is zero amps and each 82 steps is one amp, so a reading of 266
         ' shows 2 A.
@@ -472,7 +472,7 @@ Partial Public Class DCBL_Gui
 
         ' The slider value is in hundredths of a millimetre, rounded to whole millimetres. It is
         ' clamped to 0..17000 to match the 170 mm labelled by r1..r17.
-        posCurr = 100 * CInt(Angle / countsPerUnit)
+        posCurr = 100 * CInt(Angle / countsPerMm)
         If posCurr < 0 Then
             posCurr = 0
         End If
@@ -484,8 +484,8 @@ Partial Public Class DCBL_Gui
         lblNumPos.Text = "(" & Angle.ToString("N0") & ")"
 
         'Get the mininum and maximum lines to mark the 'Operating Range' on the ruler
-        posMin = CInt(userMin / countsPerUnit)
-        posMax = CInt(userMax / countsPerUnit)
+        posMin = CInt(userMin / countsPerMm)
+        posMax = CInt(userMax / countsPerMm)
 
 
         're Draw the Operating Range bar on the ruler
@@ -515,7 +515,7 @@ Partial Public Class DCBL_Gui
         End If
 
         ' Orange is shown when status bit 2 is clear.
-        If Enc_Warning = 0 Then
+        If encoderOk = 0 Then
             btnEncWarn.BackColor = Color.Orange
         Else
             btnEncWarn.BackColor = Color.LightGray
@@ -601,9 +601,9 @@ Partial Public Class DCBL_Gui
         End If
 
         If statusBits.Get(2) Then
-            Enc_Warning = 1
+            encoderOk = 1
         Else
-            Enc_Warning = 0
+            encoderOk = 0
         End If
 
         If statusBits.Get(4) Then
@@ -887,15 +887,15 @@ Partial Public Class DCBL_Gui
         If Pitch = 0 Then
             Pitch = 1
         End If
-        countsPerUnit = 16384 / Pitch
+        countsPerMm = 16384 / Pitch
         Dim counterValue As Integer
         If units = "mm" Then
             ' At a 1 mm pitch, 10 mm gives 163840 counts and 1 inch gives 25.4*16384 = 416153.6,
             ' rounded to 416154. Convert.ToInt32 rounds halves to even. Values beyond the Integer
             ' range are held at plus or minus Integer.MaxValue, so Math.Abs of the result is safe.
-            counterValue = Convert.ToInt32(Math.Min(Math.Max(CDbl(unitsValue * countsPerUnit), -Integer.MaxValue), Integer.MaxValue))
+            counterValue = Convert.ToInt32(Math.Min(Math.Max(CDbl(unitsValue * countsPerMm), -Integer.MaxValue), Integer.MaxValue))
         Else
-            counterValue = Convert.ToInt32(Math.Min(Math.Max(25.4 * unitsValue * countsPerUnit, -Integer.MaxValue), Integer.MaxValue))
+            counterValue = Convert.ToInt32(Math.Min(Math.Max(25.4 * unitsValue * countsPerMm, -Integer.MaxValue), Integer.MaxValue))
         End If
         Return counterValue
     End Function
@@ -904,14 +904,14 @@ Partial Public Class DCBL_Gui
         If Pitch = 0 Then
             Pitch = 1
         End If
-        countsPerUnit = 16384 / Pitch
+        countsPerMm = 16384 / Pitch
         Dim unitsValue As Single
         If units = "mm" Then
             ' The result is rounded to 4 decimals, so converting back with GetCounterValue can
             ' differ by one or two counts at a 1 mm pitch.
-            unitsValue = CSng(Math.Round(counterValue / countsPerUnit, 4))
+            unitsValue = CSng(Math.Round(counterValue / countsPerMm, 4))
         Else
-            unitsValue = CSng(Math.Round(counterValue / (25.4 * countsPerUnit), 4))
+            unitsValue = CSng(Math.Round(counterValue / (25.4 * countsPerMm), 4))
         End If
         Return unitsValue
     End Function

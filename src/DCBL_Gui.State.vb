@@ -79,11 +79,11 @@ Partial Public Class DCBL_Gui
     Dim logLineCounter As Integer = 0
     Dim units As String = "mm"
     Dim Pitch As Single = 4.0
-    Dim motorRPM As Single = 0.0
+    Dim motorSpeed As Single = 0.0
     Private Angle As Single = 0.0
     Private Current As Single = 0.0
 
-    Private Enc_Warning As Byte = 0
+    Private encoderOk As Byte = 0
     Private positionReached As Byte = 0
     Private brakeOn As Byte = 0
     Private L1 As Byte = 0

@@ -58,7 +58,7 @@ Partial Public Class DCBL_Gui
     ''' Single carries about 7 significant digits, so not every whole number above 16,777,216 (2^24)
     ''' is exact; for example, 16,777,217 is stored as 16,777,216.
     ''' </summary>
-    Private countsPerUnit As Single
+    Private countsPerMm As Single
 
     Private currentDisplay As Single
 
