@@ -51,8 +51,7 @@ Partial Public Class DCBL_Gui
             commEstablished = True
 
             'leave communication to another thread
-            Dim mystart As ThreadStart = AddressOf ParseMessage
-            Dim myThread As New Thread(mystart)
+            Dim myThread As New Thread(AddressOf ParseMessage)
             myThread.Start()
             myThread.Join()
 
@@ -209,7 +208,7 @@ Partial Public Class DCBL_Gui
         ' waits 250 ms for its reply.
         For index As Integer = 0 To 8
             GetConfigById(index)
-            progValue = progValue + Int(11.0)
+            progValue = progValue + 11
             frmMessage.progEeprom.Value = progValue
             Application.DoEvents()
             Thread.Sleep(250)

@@ -186,7 +186,7 @@ Partial Public Class DCBL_Gui
             ' In relative mode the slider shows the resulting absolute position. The millimetre
             ' value is rounded to a whole number before scaling by 100, so the slider lands on
             ' whole millimetres. Either way a target beyond the slider leaves it at its end.
-            PosCommand.Value = Math.Min(Math.Max(100 * CInt((Angle + PosComm) * Pitch / (16384)), PosCommand.Minimum), PosCommand.Maximum)
+            PosCommand.Value = Math.Min(Math.Max(100 * CInt((Angle + PosComm) * Pitch / 16384), PosCommand.Minimum), PosCommand.Maximum)
         End If
 
         '2 = sign: 1-plus, 0-minus
@@ -356,10 +356,6 @@ Partial Public Class DCBL_Gui
     Private Sub ProcessValues_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProcessValues.Tick
 
 
-        Dim msgConfig As String
-        msgConfig = Trim(txtARValues.Text)
-
-
         If commEstablished And (Not haveConfig) Then 'Read first all configurations
             ' The flag is set before the read so the first configuration is requested only once.
             haveConfig = True
@@ -503,8 +499,8 @@ Partial Public Class DCBL_Gui
         lblPosCommUnits.Text = units
 
 
-        lblDispMin.Text = "" & GetUnitsValue(userMin).ToString("N3") & " " & units & " (" & userMin.ToString("N0") & ")"
-        lblDispMax.Text = "" & GetUnitsValue(userMax).ToString("N3") & " " & units & " (" & userMax.ToString("N0") & ")"
+        lblDispMin.Text = GetUnitsValue(userMin).ToString("N3") & " " & units & " (" & userMin.ToString("N0") & ")"
+        lblDispMax.Text = GetUnitsValue(userMax).ToString("N3") & " " & units & " (" & userMax.ToString("N0") & ")"
 
         If positionReached = 0 Then
             btnPosReached.BackColor = Color.LightGray
@@ -559,7 +555,7 @@ Partial Public Class DCBL_Gui
             Next
         Else
             For intCount = 1 To 17
-                TabOperate.Controls("r" & intCount).Text = "" & ((intCount * 10) / 25.4).ToString("N1")
+                TabOperate.Controls("r" & intCount).Text = ((intCount * 10) / 25.4).ToString("N1")
             Next
         End If
 
@@ -568,13 +564,13 @@ Partial Public Class DCBL_Gui
     Public Sub updateConfigBoxes()
 
         ' Setting these boxes fires their TextChanged handlers, which refresh the count labels.
-        txtMA.Text = "" & GetUnitsValue(userMin).ToString("N4")
-        txtZR.Text = "" & GetUnitsValue(userMax).ToString("N4")
-        txtLA.Text = "" & GetUnitsValue(stroke).ToString("N4")
+        txtMA.Text = GetUnitsValue(userMin).ToString("N4")
+        txtZR.Text = GetUnitsValue(userMax).ToString("N4")
+        txtLA.Text = GetUnitsValue(stroke).ToString("N4")
         txtLS.Text = "" & lowSpeed
         txtDB.Text = "" & deadBand
         txtTB.Text = "" & talkInterval
-        txtAB.Text = "" & GetUnitsValue(lowAngle).ToString("N4")
+        txtAB.Text = GetUnitsValue(lowAngle).ToString("N4")
         txtPitch.Text = "" & Pitch * 1000
         If statusChanged = True Then
             cmbUnits.SelectedIndex = cmbUnits.FindStringExact(units)        'If units changed through the pendant then update the selection of the units
@@ -675,22 +671,18 @@ Partial Public Class DCBL_Gui
     End Sub
 
     Private Sub LogWriteRxString()
-        Dim rxLine As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Rx, " & strStatus & vbCrLf
-        logString &= rxLine
+        logString &= DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Rx, " & strStatus & vbCrLf
         logLineCounter += 1
     End Sub
 
     Private Sub LogWriteTxString()
-        Dim txValues As String = ""
-        txValues = String.Join(",", CommandByte)
-        Dim txLine As String
+        Dim txValues As String = String.Join(",", CommandByte)
         ' Each Tx row is padded to the 19 header columns. TimeStamp and RxTx take two, so a
         ' 10-byte command gets 7 extra commas, and a command longer than 17 bytes gets none.
         For padCount As Integer = 1 To 19 - CommandByte.Length - 2
             txValues &= ","
         Next
-        txLine = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Tx, " & txValues & vbCrLf
-        logString &= txLine
+        logString &= DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Tx, " & txValues & vbCrLf
         logLineCounter += 1
     End Sub
 
@@ -864,10 +856,9 @@ Partial Public Class DCBL_Gui
     End Sub
 
     Private Sub tabsSet_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabsSet.SelectedIndexChanged
-        Dim selectedTab As Integer = tabsSet.SelectedIndex
         ' The tab index itself is the argument, so reordering the tabs changes what
         ' StartStopConfig receives.
-        StartStopConfig(selectedTab)
+        StartStopConfig(tabsSet.SelectedIndex)
     End Sub
 
     Private Sub cmbUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbUnits.SelectedIndexChanged
