@@ -1,4 +1,4 @@
-' Jobs 2 to 6: connect, live status, read all settings, get one setting, set one setting.
+' Connect, live status, read all settings, get one setting, set one setting.
 Public Class ConnectionTests
 
     <Fact>

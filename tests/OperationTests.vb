@@ -1,4 +1,4 @@
-' Jobs 7 to 11 and 15: go to a position, jog, virtual switches, errors, test command, Auto Run.
+' Go to a position, jog, virtual switches, errors, test command, Auto Run.
 Public Class OperationTests
 
     Private Const CountsPerMm As Integer = 4096

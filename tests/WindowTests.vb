@@ -1,4 +1,4 @@
-' Jobs 12, 13, 14 and 16 (logging, units, tabs, close) and the frame assembly under job 3.
+' Logging, units, tabs and close, and the assembly of received frames.
 Public Class WindowTests
 
     <Fact>
