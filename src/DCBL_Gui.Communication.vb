@@ -58,7 +58,7 @@ Partial Public Class DCBL_Gui
         End If
 
         ' This is cleared after every received batch, whether or not a frame was completed.
-        MotorIsTalking = 0
+        silentTicks = 0
 
     End Sub
 
@@ -301,10 +301,10 @@ Partial Public Class DCBL_Gui
         haveNewCommand = True
 
         If StartConfig = 0 Then
-            statusOn = False
+            configMode = False
 
         Else
-            statusOn = True
+            configMode = True
         End If
 
     End Sub

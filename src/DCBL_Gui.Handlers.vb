@@ -383,9 +383,9 @@ Partial Public Class DCBL_Gui
             If haveNewCommand And Not IsReceiving Then
                 SendCommands(CommandByte)
                 haveNewCommand = False
-            ElseIf talkInterval = 0 And Not statusOn Then 'check if automatis status is set
+            ElseIf talkInterval = 0 And Not configMode Then 'check if automatis status is set
 
-                ' With no talk interval and status off, every tick still sends something:
+                ' With no talk interval and outside configuration mode, each tick still sends something:
                 ' CommandByte is repeated when it starts with 129, 1, and otherwise a NOP replaces
                 ' it.
                 If (CommandByte(0) = 129) And (CommandByte(1) = 1) Then
@@ -421,16 +421,16 @@ Partial Public Class DCBL_Gui
         ' are converted by 25.4 separately.
         countsPerMm = 16384 / Pitch
 
-        'Add 1 to the Motor Talking variable (if it is coming to the maximum value), set it to 13
-        MotorIsTalking += 1
+        'Add 1 to the count of silent ticks (if it is coming to the maximum value), set it to 13
+        silentTicks += 1
         ' The counter is capped at 13 rather than reset, so a silent motor still reads above 12
         ' and stays red while the count stops growing.
-        If MotorIsTalking > 10000 Then
-            MotorIsTalking = 13
+        If silentTicks > 10000 Then
+            silentTicks = 13
         End If
 
         ' More than 12 counted GUI ticks shows the motor as not sending.
-        If MotorIsTalking > 12 Then
+        If silentTicks > 12 Then
             btnMotStatus.BackColor = Color.Red
             lblMotorStatus.Text = "Not Sending"
         Else

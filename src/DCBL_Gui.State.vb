@@ -62,12 +62,12 @@ Partial Public Class DCBL_Gui
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''' 
     '''''''''''''''''''''Task control flags'''''''''''''''''''''''''''''''''''''''''''''''    
     Private IsReceiving As Boolean = False
-    Private statusOn As Boolean = False 'default off until user turns it on
+    Private configMode As Boolean = False 'default off until user turns it on
     Private haveNewCommand As Boolean = False
     Private haveConfig As Boolean = False
     Dim commEstablished As Boolean = False
     Dim commError As Boolean = False
-    Private MotorIsTalking As Integer = 0
+    Private silentTicks As Integer = 0
     Private countConfigMess As Integer = 0
     Private strStatus As String = ""
     Private statusChanged As Boolean = False
