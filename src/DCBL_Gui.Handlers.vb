@@ -671,7 +671,8 @@ Partial Public Class DCBL_Gui
     End Sub
 
     Private Sub LogWriteRxString()
-        logString &= DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Rx, " & strStatus & vbCrLf
+        Dim rxLine As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Rx, " & strStatus & vbCrLf
+        logString &= rxLine
         logLineCounter += 1
     End Sub
 
@@ -682,7 +683,8 @@ Partial Public Class DCBL_Gui
         For padCount As Integer = 1 To 19 - CommandByte.Length - 2
             txValues &= ","
         Next
-        logString &= DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Tx, " & txValues & vbCrLf
+        Dim txLine As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff") & ",Tx, " & txValues & vbCrLf
+        logString &= txLine
         logLineCounter += 1
     End Sub
 
